@@ -135,6 +135,10 @@ Public Class Form1
             writer.WriteLine(Me.TextBox5.Text)
             writer.WriteLine(Me.TextBox6.Text)
         Next
+        If ListView1.Items.Count = 0 Then
+            writer.WriteLine(Me.TextBox5.Text)
+            writer.WriteLine(Me.TextBox6.Text)
+        End If
         writer.Close()
         writer.Dispose()
 
@@ -148,7 +152,8 @@ Public Class Form1
         Next
 
         Dim cs As New CADAutoSign.CADBatchSign
-        TextBox1.Text = cs.AddBatchSign(mylist, TextBox6.Text, Me.TextBox5.Text, ComboBox1.SelectedIndex, strSignMark)
+        ' Removal mode 1 removes all signatures, whatever ComboBox1 says.
+        TextBox1.Text = cs.AddBatchSign(mylist, TextBox6.Text, Me.TextBox5.Text, 1, strSignMark)
         cs = Nothing
 
         MsgBox("执行完毕！", MsgBoxStyle.Information, "提示")
@@ -164,8 +169,9 @@ Public Class Form1
         If File.Exists(strPath + "\SignUser.ini") Then
             Dim reader As New StreamReader(strPath & "\SignUser.ini")
             While Not reader.EndOfStream
-                ' Each line must be "shown name;code". A line without ";" makes str(1) throw.
+                ' Each line must be "shown name;code". A line without ";" (a blank one too) is skipped.
                 Dim str() As String = Split(reader.ReadLine, ";")
+                If UBound(str) < 1 Then Continue While
                 ComboBox5.Items.Add(str(0))
                 ComboBox6.Items.Add(str(1))
             End While

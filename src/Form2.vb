@@ -9,7 +9,8 @@ Public Class Form2
         If File.Exists(strPath & "\SignUser.ini") Then
             Dim reader As New StreamReader(strPath & "\SignUser.ini")
             While Not reader.EndOfStream
-                ListView1.Items.Add(New ListViewItem(Split(reader.ReadLine, ";")))
+                Dim str() As String = Split(reader.ReadLine, ";")
+                If UBound(str) >= 1 Then ListView1.Items.Add(New ListViewItem(str))
             End While
             reader.Close()
             reader.Dispose()

@@ -37,11 +37,13 @@ Public Class BatchSignTests
             Next
             Assert.Equal(files, f.TextBox1.Lines.Select(Function(l) Split(l, " : ")(0)))
 
-            f.ComboBox1.SelectedIndex = 1
+            f.ListView1.Items.Clear()
+            f.ListView2.Items.Clear()
             Assert.Equal({"提示"}, Click(f.Button5))
             For Each file In files
                 Assert.Empty(IO.File.ReadAllLines(file & ".sign"))
             Next
+            Assert.Equal({"乙", "证书乙"}, IO.File.ReadAllLines(Path.Combine(ProgramDir, "SignCert.ini")))
         End Using
     End Sub
 
