@@ -40,14 +40,14 @@ Public Class Form1
         writer.Dispose()
 
         Dim strSignMark As String = ""
-        For strIndex = 0 To ListView2.Items.Count - 1
+        For intIndex = 0 To ListView2.Items.Count - 1
             If strSignMark = "" Then
                 ' Fields are read as 0,1,3,2,4,5, so each row is sent as role, count, lock,
                 ' signer, date, joint. Rows are joined by ";". For example, with role index 4,
                 ' count index 0, locked and joint index 0, the row is "4,0,1,signer,date,0".
-                strSignMark = ListView2.Items(strIndex).SubItems(0).Text & "," & ListView2.Items(strIndex).SubItems(1).Text & "," & ListView2.Items(strIndex).SubItems(3).Text & "," & ListView2.Items(strIndex).SubItems(2).Text & "," & ListView2.Items(strIndex).SubItems(4).Text & "," & ListView2.Items(strIndex).SubItems(5).Text
+                strSignMark = ListView2.Items(intIndex).SubItems(0).Text & "," & ListView2.Items(intIndex).SubItems(1).Text & "," & ListView2.Items(intIndex).SubItems(3).Text & "," & ListView2.Items(intIndex).SubItems(2).Text & "," & ListView2.Items(intIndex).SubItems(4).Text & "," & ListView2.Items(intIndex).SubItems(5).Text
             Else
-                strSignMark = strSignMark & ";" & ListView2.Items(strIndex).SubItems(0).Text & "," & ListView2.Items(strIndex).SubItems(1).Text & "," & ListView2.Items(strIndex).SubItems(3).Text & "," & ListView2.Items(strIndex).SubItems(2).Text & "," & ListView2.Items(strIndex).SubItems(4).Text & "," & ListView2.Items(strIndex).SubItems(5).Text
+                strSignMark = strSignMark & ";" & ListView2.Items(intIndex).SubItems(0).Text & "," & ListView2.Items(intIndex).SubItems(1).Text & "," & ListView2.Items(intIndex).SubItems(3).Text & "," & ListView2.Items(intIndex).SubItems(2).Text & "," & ListView2.Items(intIndex).SubItems(4).Text & "," & ListView2.Items(intIndex).SubItems(5).Text
             End If
         Next
 
