@@ -66,7 +66,7 @@ Public Class Form1
 
     End Sub
 
-    Private Function test(ByVal ParamArray a() As String) As Boolean
+    Private Function SaveBase64File(ByVal ParamArray a() As String) As Boolean
 
         Dim strSaveFilePath As String = a(0)
         Dim fs As New FileStream(strSaveFilePath, FileMode.CreateNew)
@@ -82,8 +82,8 @@ Public Class Form1
 
     End Sub
 
-    Private Sub aaa(ByVal ParamArray test() As Integer)
-        MsgBox(UBound(test))
+    Private Sub ShowUpperBound(ByVal ParamArray values() As Integer)
+        MsgBox(UBound(values))
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
